@@ -1,0 +1,62 @@
+Imports System.Globalization
+Imports System.Threading
+
+' Hilfen der Tests: jeder Test läuft auf einem eigenen STA-Thread mit fester Kultur (en-US), mit
+' den Vorgaben von My.Settings, und Form1 wird wie im Programm erzeugt und angezeigt.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Module Ui
+
+    Function Settings() As Global.Bicycle.My.MySettings
+        Return Global.Bicycle.My.MySettings.Default
+    End Function
+
+    Sub Run(ByVal body As Action)
+        Dim fehler As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Try
+                                     Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
+                                     Settings().Reset()
+                                     body()
+                                 Catch ex As Exception
+                                     fehler = ex
+                                 Finally
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                         f.Close()
+                                     Next
+                                 End Try
+                             End Sub)
+        th.IsBackground = True
+        th.SetApartmentState(ApartmentState.STA)
+        th.Start()
+        Assert.True(th.Join(120000), "Test hängt (offener Dialog?)")
+        If fehler IsNot Nothing Then Throw New Exception(fehler.Message, fehler)
+    End Sub
+
+    Function Start() As Form1
+        Dim f As New Form1
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ' Sobald ein Formular offen ist, auf das match passt (etwa ein modaler Dialog), läuft action damit
+    Sub Answer(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                    If match(f) Then
+                                        tm.Stop()
+                                        action(f)
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
+
+    Function Lines(ByVal lst As ListBox) As String()
+        Return lst.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()
+    End Function
+
+End Module
