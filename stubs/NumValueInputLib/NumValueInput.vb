@@ -34,6 +34,8 @@ Public Class NumValueInput
     Private mNormalFore As Color
     Private mIsError As Boolean
     Private mNormalBack As Color
+    ' Vom Benutzer betreten oder bearbeitet seit der letzten bestandenen Prüfung
+    Private mBetreten As Boolean
 
     Public Sub New()
         ' ShowAlways: Hinweis auch ohne aktives Fenster (unter Xvfb ohne Fenstermanager)
@@ -122,7 +124,13 @@ Public Class NumValueInput
         Dim d As Double
         If LiesZahl(Text, d) Then NumValue = d
         If mIsError AndAlso PruefeText() Is Nothing Then ZeigeFehler(False)
+        If Focused Then mBetreten = True
         MyBase.OnTextChanged(e)
+    End Sub
+
+    Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+        mBetreten = True
+        MyBase.OnEnter(e)
     End Sub
 
     ' Nur Ziffern, Dezimaltrennzeichen, Minus und Steuerzeichen (Rücktaste usw.) zulassen
@@ -137,15 +145,20 @@ Public Class NumValueInput
         MyBase.OnKeyPress(e)
     End Sub
 
-    ' Beim Verlassen prüfen: Ja setzt 0 und lässt den Fokus gehen, Nein behält ihn
+    ' Beim Verlassen prüfen: Ja setzt 0 und lässt den Fokus gehen, Nein behält ihn.
+    ' Nur Felder, die der Benutzer betreten hat: Mono prüft beim Schließen der Form alle
+    ' Felder, auch solche, deren Text nur aus dem Code kommt.
     Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
-        Dim msg As String = PruefeText()
+        Dim msg As String = Nothing
+        If mBetreten Then msg = PruefeText()
         If msg Is Nothing Then
             ZeigeFehler(False)
+            mBetreten = False
         ElseIf MessageBox.Show(msg & vbCrLf & ErrorMsgPart, ErrorMsgTitle, MessageBoxButtons.YesNo,
                                MessageBoxIcon.Exclamation) = DialogResult.Yes Then
             ZeigeFehler(False)
             Text = "0"
+            mBetreten = False
         Else
             ZeigeFehler(True)
             e.Cancel = True
