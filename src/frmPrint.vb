@@ -12,6 +12,15 @@ Public Class frmPrint
     Public Sub New()
         Me.Text = "Druckvorschau"
         Me.Document = PrintDocument1
+        ' Monos Vorschau druckt über ihren Druckknopf nicht; der erste Knopf ihrer ToolBar druckt daher hier
+        For Each bar As ToolBar In Me.Controls.OfType(Of ToolBar)()
+            AddHandler bar.ButtonClick, Sub(s As Object, e As ToolBarButtonClickEventArgs)
+                                            If e.Button Is bar.Buttons(0) Then
+                                                PrintDocument1.PrintController = New StandardPrintController
+                                                PrintDocument1.Print()
+                                            End If
+                                        End Sub
+        Next
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -26,6 +35,8 @@ Public Class frmPrint
         fmt.SetTabStops(0, New Single() {70, 70, 70, 70, 70, 70, 70})
 
         With e.Graphics
+            ' Mono rechnet auf der Druckerfläche in Punkten statt in Hundertstel Zoll: zurückskalieren
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then .ScaleTransform(0.72F, 0.72F)
             .DrawString(clsPrint.str0, fntKopf, Brushes.Black, x, y)
             y += fntKopf.GetHeight(e.Graphics) * 2
             .DrawString(clsPrint.str1, fntTitel, Brushes.Black, x, y)

@@ -1,4 +1,6 @@
+Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Reflection
 
 ' Ein kurzer Test je Aufgabe aus JOBS.md, durch Form1, wie das Programm es aufbaut.
 Public Class JobTests
@@ -87,6 +89,169 @@ Public Class JobTests
                 Assert.Equal(3 + 31, l.Length)
                 Assert.StartsWith("5" & vbTab, l(3))
                 Assert.Equal("35" & vbTab & "1.57" & vbTab & "55" & vbTab & "153" & vbTab & "304" & vbTab & "0" & vbTab & "480", l(33))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job05_Falsche_Eingabe_fragt_Ja_setzt_0_Nein_behaelt_den_Fokus()
+        Run(Sub()
+                Dim f = Start()
+                Const Teil = vbCrLf & "Weiter (und die Eingabe auf 0 setzen)? "
+                f.numMasse.Focus()
+                f.numMasse.Text = "500"
+                Dim meldung = AnswerMsgBox("No")
+                f.numTemp.Focus()
+                Assert.Equal("Eingabefehler: Die Eingabe ist nicht im zulässigen Wertebereich!" & Teil, meldung())
+                Assert.True(f.numMasse.Focused)
+                Assert.Equal(Color.Red, f.numMasse.BackColor)
+
+                meldung = AnswerMsgBox("Yes")
+                f.numTemp.Focus()
+                Assert.NotNull(meldung())
+                Assert.Equal("0", f.numMasse.Text)
+                Assert.True(f.numTemp.Focused)
+
+                f.numStirnfläche.Focus()
+                f.numStirnfläche.Text = "-0.5"
+                meldung = AnswerMsgBox("Yes")
+                f.numTemp.Focus()
+                Assert.Equal("Eingabefehler: Negative Eingaben sind nicht zulässig!" & Teil, meldung())
+                Assert.Equal("0", f.numStirnfläche.Text)
+
+                f.numGegenwind.Focus()
+                f.numGegenwind.Text = ""
+                meldung = AnswerMsgBox("Yes")
+                f.numTemp.Focus()
+                Assert.Equal("Eingabefehler: Nur numerische Eingaben!" & Teil, meldung())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job08_Grafik_zeigt_Gesamt_und_Luftwiderstandsleistung_mit_Zoom()
+        Run(Sub()
+                Dim f = Start()
+                f.TabControl1.SelectedIndex = 2
+                Dim tabelle = Lines(f.lstTabelle).Skip(3).Select(Function(z) z.Split(CChar(vbTab))).ToArray()
+                f.TabControl1.SelectedIndex = 3
+                Dim gesamt = f.Chart1.Series("Gesamtleistung inkl. Wirkungsgrad").Points
+                Dim luft = f.Chart1.Series("Luftwiderstandsleistung").Points
+                Assert.Equal({36, 36}, {gesamt.Count, luft.Count})
+                For Each zeile In tabelle
+                    Assert.Equal({CDbl(zeile(6)), CDbl(zeile(4))}, {gesamt(CInt(zeile(0))).YValues(0), luft(CInt(zeile(0))).YValues(0)})
+                Next
+                For Each erwartet In {"Zoom Out 5 35", "Zoom In 0 35", "Zoom Out 5 35"}
+                    With f.Chart1.ChartAreas("ChartArea1").AxisX.ScaleView
+                        Assert.Equal(erwartet, f.btnResetZoom.Text & " " & .ViewMinimum & " " & .ViewMaximum)
+                    End With
+                    f.btnResetZoom.PerformClick()
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job09_Druck_von_Ergebnisblatt_und_Tabelle()
+        Run(Sub()
+                Dim f = Start()
+                f.TabControl1.SelectedIndex = 1
+                f.ToolStripButton2.PerformClick()
+                Dim fr = Application.OpenForms.OfType(Of frmPrint).Single()
+                Assert.Equal(String.Concat(Lines(f.lstErgebnisse).Select(Function(z) z & vbCrLf)), clsPrint.str2)
+                Assert.Null(clsPrint.str3)
+                ' Die Seite entsteht, und der Druckknopf der Vorschau druckt sie auf dem Standarddrucker
+                Dim seiten As Integer = 0
+                AddHandler fr.Document.EndPrint, Sub(s, e) seiten += 1
+                Dim bar = fr.Controls.OfType(Of ToolBar).Single()
+                GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                Assert.Equal(1, seiten)
+                Assert.IsType(Of StandardPrintController)(fr.Document.PrintController)
+                fr.Close()
+
+                f.TabControl1.SelectedIndex = 2
+                f.ToolStripButton2.PerformClick()
+                Assert.Equal(String.Concat(Lines(f.lstTabelle).Select(Function(z) z & vbCrLf)), clsPrint.str2)
+                Assert.StartsWith("Legende:" & vbCrLf & "Pr = Rollreibungsleistung", clsPrint.str3)
+                Assert.Single(Application.OpenForms.OfType(Of frmPrint))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job10_Druck_der_Grafik_zeigt_ihre_Vorschau()
+        Run(Sub()
+                Dim f = Start()
+                f.TabControl1.SelectedIndex = 3
+                Dim vorschau As PrintPreviewDialog = Nothing
+                Answer(Function(d) TypeOf d Is PrintPreviewDialog, Sub(d)
+                                                                      vorschau = CType(d, PrintPreviewDialog)
+                                                                      d.Close()
+                                                                  End Sub)
+                f.ToolStripButton2.PerformClick()
+                Assert.NotNull(vorschau.Document)
+                Assert.IsNotType(Of frmPrint)(vorschau)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job11_Hilfe_oeffnet_Bicycle_chm_sonst_Meldung()
+        Run(Sub()
+                Dim ordner = Path.Combine(Path.GetTempPath(), "bicycle-hilfe-" & Guid.NewGuid().ToString("N"))
+                Dim protokoll = Path.Combine(ordner, "viewer.txt")
+                Dim viewer = Path.Combine(ordner, "viewer.sh")
+                Directory.CreateDirectory(ordner)
+                File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$@"" > " & protokoll & ".tmp && mv " & protokoll & ".tmp " & protokoll & vbLf)
+                Process.Start("chmod", "+x " & viewer).WaitForExit()
+                Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+                Dim vorher = Environment.CurrentDirectory
+                Dim f = Start()
+                Try
+                    ' Bicycle.chm liegt beim Programm
+                    Environment.CurrentDirectory = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
+                    f.ToolStripButton3.PerformClick()
+                    Dim warte = Stopwatch.StartNew()
+                    While Not File.Exists(protokoll) AndAlso warte.Elapsed.TotalSeconds < 30
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(100)
+                    End While
+                    Assert.Contains("Bicycle.chm", File.ReadAllText(protokoll))
+
+                    Environment.CurrentDirectory = ordner
+                    Dim meldung = AnswerMsgBox("OK")
+                    f.ToolStripButton3.PerformClick()
+                    Assert.EndsWith(": Die Hilfedatei ""Bicycle.chm"" wurde nicht gefunden!", meldung())
+                Finally
+                    Environment.CurrentDirectory = vorher
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job12_Info_zeigt_Programminformationen_und_schliesst_mit_OK()
+        Run(Sub()
+                Dim f = Start()
+                Dim gezeigt As String() = Nothing
+                Answer(Function(d) TypeOf d Is frmAbout, Sub(d)
+                                                             Dim fa = CType(d, frmAbout)
+                                                             gezeigt = {fa.lblTitel.Text, fa.lblVersion.Text, fa.lblBeschreibung.Text}
+                                                             fa.btnOK.PerformClick()
+                                                         End Sub)
+                f.ToolStripButton4.PerformClick()
+                Assert.Equal({"Bicycle", "Version 1.0.0.0", "Leistungsbedarf (Tretleistung) beim Fahrradfahren"}, gezeigt)
+                Assert.False(Application.OpenForms.OfType(Of frmAbout).Any())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job13_Beenden_speichert_Eingaben_und_Radtyp_fuer_den_naechsten_Start()
+        Run(Sub()
+                Dim f = Start()
+                f.numMasse.Text = "95.5"
+                f.num_s.Text = "70"
+                f.cboRadtyp.SelectedIndex = 3
+                f.ToolStripButton1.PerformClick()
+                Assert.True(f.IsDisposed)
+                Assert.Equal({95.5, 70.0, 3.0}, {Settings().m, Settings().s, CDbl(Settings().cboRadtypInd)})
+
+                Dim g = Start()
+                Assert.Equal({"95.5", "70", "Liegerad auf Asphalt"}, {g.numMasse.Text, g.num_s.Text, g.cboRadtyp.Text})
             End Sub)
     End Sub
 

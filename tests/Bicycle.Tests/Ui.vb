@@ -1,4 +1,5 @@
 Imports System.Globalization
+Imports System.Reflection
 Imports System.Threading
 
 ' Hilfen der Tests: jeder Test läuft auf einem eigenen STA-Thread mit fester Kultur (en-US), mit
@@ -54,6 +55,18 @@ Module Ui
                             End Sub
         tm.Start()
     End Sub
+
+    ' Antwortet auf die nächste MessageBox (unter Mono eine MessageBoxForm) mit dem Knopf knopf;
+    ' die gelieferte Funktion gibt danach "Titel: Meldung" zurück
+    Function AnswerMsgBox(ByVal knopf As String) As Func(Of String)
+        Dim meldung As String = Nothing
+        Answer(Function(f) f.GetType().Name = "MessageBoxForm",
+               Sub(f)
+                   meldung = f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                   f.Controls.OfType(Of Button).First(Function(b) b.Text = knopf).PerformClick()
+               End Sub)
+        Return Function() meldung
+    End Function
 
     Function Lines(ByVal lst As ListBox) As String()
         Return lst.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()
