@@ -102,14 +102,14 @@ Public Class JobTests
                 Dim meldung = AnswerMsgBox("No")
                 f.numTemp.Focus()
                 Assert.Equal("Eingabefehler: Die Eingabe ist nicht im zulässigen Wertebereich!" & Teil, meldung())
-                Assert.True(f.numMasse.Focused)
+                Assert.Same(f.numMasse, f.ActiveControl)
                 Assert.Equal(Color.Red, f.numMasse.BackColor)
 
                 meldung = AnswerMsgBox("Yes")
                 f.numTemp.Focus()
                 Assert.NotNull(meldung())
                 Assert.Equal("0", f.numMasse.Text)
-                Assert.True(f.numTemp.Focused)
+                Assert.Same(f.numTemp, f.ActiveControl)
 
                 f.numStirnfläche.Focus()
                 f.numStirnfläche.Text = "-0.5"
@@ -204,7 +204,7 @@ Public Class JobTests
                 Dim f = Start()
                 Try
                     ' Bicycle.chm liegt beim Programm
-                    Environment.CurrentDirectory = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
+                    Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
                     f.ToolStripButton3.PerformClick()
                     Dim warte = Stopwatch.StartNew()
                     While Not File.Exists(protokoll) AndAlso warte.Elapsed.TotalSeconds < 30

@@ -23,7 +23,7 @@ Module Ui
                                      fehler = ex
                                  Finally
                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                         f.Close()
+                                         f.Dispose()
                                      Next
                                  End Try
                              End Sub)
@@ -41,17 +41,21 @@ Module Ui
         Return f
     End Function
 
-    ' Sobald ein Formular offen ist, auf das match passt (etwa ein modaler Dialog), läuft action damit
+    ' Sobald ein Formular offen ist, auf das match passt (etwa ein modaler Dialog), läuft action
+    ' damit, bei jedem Takt wieder, bis dieses Formular geschlossen ist
     Sub Answer(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim ziel As Form = Nothing
         AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                    If match(f) Then
-                                        tm.Stop()
-                                        action(f)
-                                        Exit For
-                                    End If
-                                Next
+                                Dim offen = Application.OpenForms.Cast(Of Form).ToArray()
+                                If ziel Is Nothing Then ziel = offen.FirstOrDefault(match)
+                                If ziel Is Nothing Then
+                                    Exit Sub
+                                ElseIf offen.Contains(ziel) Then
+                                    action(ziel)
+                                Else
+                                    tm.Stop()
+                                End If
                             End Sub
         tm.Start()
     End Sub
