@@ -111,25 +111,23 @@ Public Class Form1
     End Sub
 
     Private Sub numRollwiderstand_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles numRollwiderstand.TextChanged
-        ' The text must parse as a number in the current culture; CDbl throws on empty or
-        ' non-numeric text.
-        k = CDbl(numRollwiderstand.Text)
+        k = numRollwiderstand.NumValue
     End Sub
 
     Private Sub numStirnfläche_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles numStirnfläche.TextChanged
-        a = CDbl(numStirnfläche.Text)
+        a = numStirnfläche.NumValue
     End Sub
 
     Private Sub numLuftwiderstand_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles numLuftwiderstand.TextChanged
-        cw = CDbl(numLuftwiderstand.Text)
+        cw = numLuftwiderstand.NumValue
     End Sub
 
     Private Sub numWirkungsgrad_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles numWirkungsgrad.TextChanged
-        eta = CDbl(numWirkungsgrad.Text)
+        eta = numWirkungsgrad.NumValue
     End Sub
 
     Private Sub numMaxSpeed_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles numMaxSpeed.TextChanged
-        maxspeed = CInt(numMaxSpeed.Text)
+        maxspeed = CInt(numMaxSpeed.NumValue)
     End Sub
 
     Private Sub cboRadtyp_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboRadtyp.SelectedIndexChanged
@@ -137,8 +135,8 @@ Public Class Form1
             Case 0
                 ' Tourenrad auf Asphalt oder festem Weg
                 a = 0.5 : k = 0.02 : cw = 1.1 : eta = 95 : maxspeed = 35
-                ' ToString and CDbl both use the current culture, so the TextChanged handlers read
-                ' back the same values.
+                ' ToString and the fields' NumValue both use the current culture, so the TextChanged
+                ' handlers read back the same values.
                 numRollwiderstand.Text = k.ToString()
                 numStirnfläche.Text = a.ToString()
                 numLuftwiderstand.Text = cw.ToString()

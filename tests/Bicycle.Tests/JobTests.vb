@@ -38,7 +38,10 @@ Public Class JobTests
     Sub Job03_Von_Hand_geaenderter_Beiwert_geht_in_die_Berechnung()
         Run(Sub()
                 Dim f = Start()
-                f.numLuftwiderstand.Text = "0.9"
+                ' Wie beim Tippen: erst leer (Rücktaste), dann "-", dann die neue Zahl
+                For Each t In {"", "-", "0.9"}
+                    f.numLuftwiderstand.Text = t
+                Next
                 f.TabControl1.SelectedIndex = 1
                 Assert.Contains("Luftwiderstandsbeiwert             : 0.90", Lines(f.lstErgebnisse))
                 Assert.Contains("Luftwiderstandsleistung            : 120 W", Lines(f.lstErgebnisse))
