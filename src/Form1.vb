@@ -349,9 +349,10 @@ Public Class Form1
 
         ' Berechnungen Leistung
         Dim Pr As Double = Math.Floor((w * m * g * k) + 0.5)          ' Roherleistung Reibung
-        ' This one is truncated, not rounded. Example: wv = 6.944, rho = 1.204, a = 0.5, cw = 1.1
-        ' give 110.88, shown as 110 W.
-        Dim Pl As Double = Math.Floor(((wv ^ 3) * rho * a * cw) / 2.0)   ' Roherleistung Luftwiderstand
+        ' Drag force from the airspeed squared (keeping its sign, so a tailwind faster than the
+        ' rider pushes) times the ground speed. This one is truncated, not rounded. Example without
+        ' wind: wv = w = 6.944, rho = 1.204, a = 0.5, cw = 1.1 give 110.88, shown as 110 W.
+        Dim Pl As Double = Math.Floor((wv * Math.Abs(wv) * w * rho * a * cw) / 2.0)   ' Roherleistung Luftwiderstand
         ' i is in percent, hence the division by 100. A descent makes b, i and Ps negative and
         ' lowers P.
         Dim Ps As Double = Math.Floor(((w * m * g * i) / 100.0) + 0.5)   ' Leistung Steigung
@@ -415,7 +416,7 @@ Public Class Form1
                 ' Unlike the summary, Pr is not rounded here, and P sums the unrounded value.
                 Pr = (z / 3.6) * m * g * k
                 wv = (z + d) / 3.6
-                Pl = Math.Floor(((wv ^ 3) * rho * a * cw) / 2.0)
+                Pl = Math.Floor((wv * Math.Abs(wv) * (z / 3.6) * rho * a * cw) / 2.0)
                 Ps = Math.Floor((((z / 3.6) * m * g * i) / 100) + 0.5)
                 P = Math.Floor((Pr + Pl + Ps) _
                           / (eta / 100.0))

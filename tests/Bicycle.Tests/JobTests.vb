@@ -80,6 +80,11 @@ Public Class JobTests
                     Assert.Contains(erwartet, l)
                 Next
                 Assert.True(f.ToolStripButton2.Visible)
+                ' Gegenwind: Luftgeschwindigkeit zum Quadrat mal Geschwindigkeit über Grund
+                f.numGegenwind.Text = "10"
+                f.TabControl1.SelectedIndex = 2
+                f.TabControl1.SelectedIndex = 1
+                Assert.Contains("Luftwiderstandsleistung            : 274 W", Lines(f.lstErgebnisse))
             End Sub)
     End Sub
 
@@ -92,6 +97,10 @@ Public Class JobTests
                 Assert.Equal(3 + 31, l.Length)
                 Assert.StartsWith("5" & vbTab, l(3))
                 Assert.Equal("35" & vbTab & "1.57" & vbTab & "55" & vbTab & "153" & vbTab & "304" & vbTab & "0" & vbTab & "480", l(33))
+                f.numGegenwind.Text = "10"
+                f.TabControl1.SelectedIndex = 1
+                f.TabControl1.SelectedIndex = 2
+                Assert.Equal("503", Lines(f.lstTabelle)(33).Split(CChar(vbTab))(4))
             End Sub)
     End Sub
 
