@@ -369,7 +369,7 @@ Public Class Form1
             .Add("Zielhöhe über NN                   : " + FormatNumber(CStr(h1), 0) + " m")
             .Add("Gegen-/Rückenwind                  : " + FormatNumber(CStr(d), 0) + " km/h")
             .Add("") ' Leerzeile
-            .Add("Fahrradtyp: " + cboRadtyp.SelectedItem.ToString())
+            .Add("Fahrradtyp: " + CStr(cboRadtyp.SelectedItem))
             .Add("") ' Leerzeile
             .Add("Stirnfläche des angestömten Objekts: " + FormatNumber(CStr(a), 2) + " m²")
             .Add("Rollwiderstandsbeiwert             : " + FormatNumber(CStr(k), 3))

@@ -80,11 +80,14 @@ Public Class JobTests
                     Assert.Contains(erwartet, l)
                 Next
                 Assert.True(f.ToolStripButton2.Visible)
-                ' Gegenwind: Luftgeschwindigkeit zum Quadrat mal Geschwindigkeit über Grund
+                ' Gegenwind: Luftgeschwindigkeit zum Quadrat mal Geschwindigkeit über Grund;
+                ' ohne Radtyp (eigener Text oder Esc in der Liste) bleiben die Beiwerte
                 f.numGegenwind.Text = "10"
+                f.cboRadtyp.SelectedIndex = -1
                 f.TabControl1.SelectedIndex = 2
                 f.TabControl1.SelectedIndex = 1
                 Assert.Contains("Luftwiderstandsleistung            : 274 W", Lines(f.lstErgebnisse))
+                Assert.Contains("Fahrradtyp: ", Lines(f.lstErgebnisse))
             End Sub)
     End Sub
 
