@@ -363,35 +363,35 @@ Public Class Form1
         ' Ergebnisse in die Liste eintragen
         With lstErgebnisse.Items
             .Clear()
-            .Add("Masse (Fahrrad + Fahrer + Gepäck)  : " + FormatNumber(CStr(m), 1) + " kg")
-            .Add("Umgebungstemperatur                : " + FormatNumber(CStr(tmp), 1) + " °C")
-            .Add("Starthöhe über NN                  : " + FormatNumber(CStr(h0), 0) + " m")
-            .Add("Zielhöhe über NN                   : " + FormatNumber(CStr(h1), 0) + " m")
-            .Add("Gegen-/Rückenwind                  : " + FormatNumber(CStr(d), 0) + " km/h")
+            .Add("Masse (Fahrrad + Fahrer + Gepäck)  : " + FormatNumber(m, 1) + " kg")
+            .Add("Umgebungstemperatur                : " + FormatNumber(tmp, 1) + " °C")
+            .Add("Starthöhe über NN                  : " + FormatNumber(h0, 0) + " m")
+            .Add("Zielhöhe über NN                   : " + FormatNumber(h1, 0) + " m")
+            .Add("Gegen-/Rückenwind                  : " + FormatNumber(d, 0) + " km/h")
             .Add("") ' Leerzeile
             .Add("Fahrradtyp: " + CStr(cboRadtyp.SelectedItem))
             .Add("") ' Leerzeile
-            .Add("Stirnfläche des angestömten Objekts: " + FormatNumber(CStr(a), 2) + " m²")
-            .Add("Rollwiderstandsbeiwert             : " + FormatNumber(CStr(k), 3))
-            .Add("Luftwiderstandsbeiwert             : " + FormatNumber(CStr(cw), 2))
-            .Add("Erdbeschleunigung                  : " + FormatNumber(CStr(g), 4) + " m/s²")
+            .Add("Stirnfläche des angestömten Objekts: " + FormatNumber(a, 2) + " m²")
+            .Add("Rollwiderstandsbeiwert             : " + FormatNumber(k, 3))
+            .Add("Luftwiderstandsbeiwert             : " + FormatNumber(cw, 2))
+            .Add("Erdbeschleunigung                  : " + FormatNumber(g, 4) + " m/s²")
             .Add("") ' Leerzeile
-            .Add("Fahrzeit                           : " + FormatNumber(CStr(cProperty.t), 2) + " h" + " (" + FormatNumber(CStr(cProperty.t * 60), 0) + " min)")
+            .Add("Fahrzeit                           : " + FormatNumber(cProperty.t, 2) + " h" + " (" + FormatNumber(cProperty.t * 60, 0) + " min)")
             .Add("Wegstrecke                         : " + CStr(cProperty.s) + " km")
-            .Add("Geschwindigkeit                    : " + FormatNumber(CStr(cProperty.v), 2) + " km/h")
+            .Add("Geschwindigkeit                    : " + FormatNumber(cProperty.v, 2) + " km/h")
             .Add("") ' Leerzeile
-            .Add("Höhendifferenz zw. Start + Ziel    : " + FormatNumber(CStr(b), 0) & " m")
-            .Add("Steigung                           : " + FormatNumber(CStr(i), 2) & " %")
-            .Add("Kletterrate                        : " + FormatNumber(CStr(t), 0) & " m/h")
-            .Add("Luftdichte                         : " + FormatNumber(CStr(rho), 3) & " kg/m³")
+            .Add("Höhendifferenz zw. Start + Ziel    : " + FormatNumber(b, 0) & " m")
+            .Add("Steigung                           : " + FormatNumber(i, 2) & " %")
+            .Add("Kletterrate                        : " + FormatNumber(t, 0) & " m/h")
+            .Add("Luftdichte                         : " + FormatNumber(rho, 3) & " kg/m³")
             .Add("") ' Leerzeile
-            .Add("Rollreibungsleistung               : " + FormatNumber(CStr(Pr), 0) & " W")
-            .Add("Luftwiderstandsleistung            : " + FormatNumber(CStr(Pl), 0) & " W")
-            .Add("Steigungsleistung                  : " + FormatNumber(CStr(Ps), 0) & " W")
-            .Add("Wirkungsgrad (Kette, Lager, etc.)  : " + FormatNumber(CStr(eta), 2) & " %")
+            .Add("Rollreibungsleistung               : " + FormatNumber(Pr, 0) & " W")
+            .Add("Luftwiderstandsleistung            : " + FormatNumber(Pl, 0) & " W")
+            .Add("Steigungsleistung                  : " + FormatNumber(Ps, 0) & " W")
+            .Add("Wirkungsgrad (Kette, Lager, etc.)  : " + FormatNumber(eta, 2) & " %")
             .Add("") ' Leerzeile
             .Add("Gesamtleistung (Tretleistung)")
-            .Add("       einschließlich Wirkungsgrad : " + FormatNumber(CStr(P), 0) & " W")
+            .Add("       einschließlich Wirkungsgrad : " + FormatNumber(P, 0) & " W")
         End With
 
         ' ReDim takes the upper bound, so each array has maxspeed + 1 slots, indexed 0 to maxspeed
@@ -430,9 +430,9 @@ Public Class Form1
                 ' Nur die obersten 30 km/h bis zur maximalen Geschwindigkeit
                 If z >= maxspeed - 30 Then
                     ' Eintragen der berechneten Werte in die Liste
-                    .Add(z & "" & vbTab & FormatNumber(CStr(t), 2) & "" & vbTab & FormatNumber(CStr(cProperty.s), 0) & "" & vbTab & _
-                        FormatNumber(CStr(Pr), 0) & vbTab & FormatNumber(CStr(Pl), 0) & vbTab & FormatNumber(CStr(Ps), 0) & vbTab & _
-                        FormatNumber(CStr(P), 0))
+                    .Add(z & "" & vbTab & FormatNumber(t, 2) & "" & vbTab & FormatNumber(cProperty.s, 0) & "" & vbTab & _
+                        FormatNumber(Pr, 0) & vbTab & FormatNumber(Pl, 0) & vbTab & FormatNumber(Ps, 0) & vbTab & _
+                        FormatNumber(P, 0))
                 End If
             Next z
         End With
