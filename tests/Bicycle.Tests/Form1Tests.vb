@@ -2,11 +2,11 @@ Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Reflection
 
-' Ein kurzer Test je Aufgabe aus JOBS.md, durch Form1, wie das Programm es aufbaut.
-Public Class JobTests
+' Ein kurzer Test je Aufgabe des Programms, durch Form1, wie das Programm es aufbaut.
+Public Class Form1Tests
 
     <Fact>
-    Sub Job01_Start_zeigt_Eingaben_mit_Vorgaben_und_Voreinstellung_des_Radtyps()
+    Sub Start_zeigt_Eingaben_mit_Vorgaben_und_Voreinstellung_des_Radtyps()
         Run(Sub()
                 Dim f = Start()
                 Assert.Equal("Leistungsbedarf (Tretleistung) beim Fahrradfahren berechnen", f.Text)
@@ -24,7 +24,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job02_Radtyp_setzt_seine_Beiwerte()
+    Sub Radtyp_setzt_seine_Beiwerte()
         Run(Sub()
                 Dim f = Start()
                 f.cboRadtyp.SelectedIndex = 1
@@ -35,7 +35,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job03_Von_Hand_geaenderter_Beiwert_geht_in_die_Berechnung()
+    Sub Von_Hand_geaenderter_Beiwert_geht_in_die_Berechnung()
         Run(Sub()
                 Dim f = Start()
                 ' Wie beim Tippen: erst leer (Rücktaste), dann "-", dann die neue Zahl
@@ -49,7 +49,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job04_Zeit_und_Strecke_ergeben_Geschwindigkeit_Geschwindigkeit_ergibt_Zeit()
+    Sub Zeit_und_Strecke_ergeben_Geschwindigkeit_Geschwindigkeit_ergibt_Zeit()
         Run(Sub()
                 Dim f = Start()
                 Assert.Equal(27.5, CDbl(f.num_v.Text), 6)
@@ -64,7 +64,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job06_Ergebnisblatt_fuer_bekannte_Eingaben()
+    Sub Ergebnisblatt_fuer_bekannte_Eingaben()
         Run(Sub()
                 Dim f = Start()
                 f.TabControl1.SelectedIndex = 1
@@ -92,7 +92,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job07_Tabelle_listet_die_obersten_31_Geschwindigkeiten()
+    Sub Tabelle_listet_die_obersten_31_Geschwindigkeiten()
         Run(Sub()
                 Dim f = Start()
                 f.TabControl1.SelectedIndex = 2
@@ -108,7 +108,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job05_Falsche_Eingabe_fragt_Ja_setzt_0_Nein_behaelt_den_Fokus()
+    Sub Falsche_Eingabe_fragt_Ja_setzt_0_Nein_behaelt_den_Fokus()
         Run(Sub()
                 Dim f = Start()
                 Const Teil = vbCrLf & "Weiter (und die Eingabe auf 0 setzen)? "
@@ -142,7 +142,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job08_Grafik_zeigt_Gesamt_und_Luftwiderstandsleistung_mit_Zoom()
+    Sub Grafik_zeigt_Gesamt_und_Luftwiderstandsleistung_mit_Zoom()
         Run(Sub()
                 Dim f = Start()
                 f.TabControl1.SelectedIndex = 2
@@ -164,7 +164,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job09_Druck_von_Ergebnisblatt_und_Tabelle()
+    Sub Druck_von_Ergebnisblatt_und_Tabelle()
         Run(Sub()
                 Dim f = Start()
                 f.TabControl1.SelectedIndex = 1
@@ -190,7 +190,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job10_Druck_der_Grafik_zeigt_ihre_Vorschau()
+    Sub Druck_der_Grafik_zeigt_ihre_Vorschau()
         Run(Sub()
                 Dim f = Start()
                 f.TabControl1.SelectedIndex = 3
@@ -206,7 +206,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job11_Hilfe_oeffnet_Bicycle_chm_sonst_Meldung()
+    Sub Hilfe_oeffnet_Bicycle_chm_sonst_Meldung()
         Run(Sub()
                 Dim ordner = Path.Combine(Path.GetTempPath(), "bicycle-hilfe-" & Guid.NewGuid().ToString("N"))
                 Dim protokoll = Path.Combine(ordner, "viewer.txt")
@@ -239,7 +239,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job12_Info_zeigt_Programminformationen_und_schliesst_mit_OK()
+    Sub Info_zeigt_Programminformationen_und_schliesst_mit_OK()
         Run(Sub()
                 Dim f = Start()
                 Dim gezeigt As String() = Nothing
@@ -255,7 +255,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job13_Beenden_speichert_Eingaben_und_Radtyp_fuer_den_naechsten_Start()
+    Sub Beenden_speichert_Eingaben_und_Radtyp_fuer_den_naechsten_Start()
         Run(Sub()
                 Dim f = Start()
                 f.numMasse.Text = "95.5"
